@@ -40,8 +40,8 @@ Module Module1
         ' All paths are relative to the folder of the executing assembly, not the working
         ' directory.
         Exe_Path = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
-        Image_Path = Exe_Path & "\image"
-        Data_Path = Exe_Path & "\quiz4.mdb"
+        Image_Path = System.IO.Path.Combine(Exe_Path, "image")
+        Data_Path = System.IO.Path.Combine(Exe_Path, "quiz4.mdb")
         ' The application ends here when the database file is missing. A missing image folder is
         ' created instead.
         If Not (System.IO.File.Exists(Data_Path)) Then

@@ -286,18 +286,18 @@ Public Class edit
             End If
             '
             ' 同じ名前のイメージファイルがあればデーターを消去
-            If System.IO.File.Exists(Image_Path & "\" & i_FileName) Then
+            If System.IO.File.Exists(System.IO.Path.Combine(Image_Path, i_FileName)) Then
                 ' File.Copy without overwrite fails when the target exists, so a file of the same
                 ' name is deleted first. Any other question that stores the same name then shows
                 ' the new picture.
-                System.IO.File.Delete(Image_Path & "\" & i_FileName)
+                System.IO.File.Delete(System.IO.Path.Combine(Image_Path, i_FileName))
             End If
             '
             ' 指定されたイメージファイルをimageディレクトリーにコピー
-            System.IO.File.Copy(OpenFileDialog1.FileName, Image_Path & "\" & i_FileName)
+            System.IO.File.Copy(OpenFileDialog1.FileName, System.IO.Path.Combine(Image_Path, i_FileName))
             '
             ' イメージを表示
-            Picture_Image.ImageLocation = Image_Path & "\" & i_FileName
+            Picture_Image.ImageLocation = System.IO.Path.Combine(Image_Path, i_FileName)
             ' Only the file name is stored. It is always resolved against Image_Path when shown.
             Txt_Image_Path.Text = i_FileName
             '
@@ -514,7 +514,7 @@ Public Class edit
                 If Image_File <> "" Then
                     ' Stored names are joined to Image_Path here, so images must live in that
                     ' folder.
-                    Picture_Image.ImageLocation = Image_Path & "\" & Image_File
+                    Picture_Image.ImageLocation = System.IO.Path.Combine(Image_Path, Image_File)
                     Txt_Image_Path.Text = DRead.Item("IMAGE_PATH").ToString()
                 Else
                     Picture_Image.Image = Nothing

@@ -65,7 +65,9 @@ Public Class question
                 MessageBox.Show("問題数が足りません。" & vbCrLf & "１０問以上登録して下さい。", "エラー", MessageBoxButtons.OK)
                 DRead.Close()
                 cn.Close()
-                Me.Close()
+                ' Closed once ShowDialog's loop runs: a Close within Load would dispose the form
+                ' (question_FormClosed) before that loop starts.
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                 Exit Sub
             End If
             ' Index 0 is unused, and indices 1 to Question_Total hold question numbers. Only the
@@ -170,7 +172,7 @@ Public Class question
             If DRead.IsDBNull(5) = True Then
                 Image_Path_Name = ""
             Else
-                Image_Path_Name = Image_Path & "\" & DRead.Item("IMAGE_PATH").ToString
+                Image_Path_Name = System.IO.Path.Combine(Image_Path, DRead.Item("IMAGE_PATH").ToString)
                 If System.IO.File.Exists(Image_Path_Name) = False Then
                     Image_Path_Name = ""
                 End If
