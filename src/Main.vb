@@ -82,6 +82,7 @@ Public Class Main
             MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK)
 
         End Try
+        New_Dlg.Dispose()
 
     End Sub
     Sub Make_Dropdown()
@@ -122,6 +123,8 @@ Public Class Main
         Dim Dlg As New licence
 
         Dlg.ShowDialog()
+        ' Disposed at once: under Mono a dialog's finalizer fails once its own controls are gone.
+        Dlg.Dispose()
 
     End Sub
     Private Sub Combo_Question_Title_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Combo_Question_Title.SelectedIndexChanged
@@ -149,6 +152,7 @@ Public Class Main
         Dim Dlg As New best10
 
         Dlg.ShowDialog()
+        Dlg.Dispose()
 
     End Sub
 

@@ -18,7 +18,6 @@ Public MustInherit Class ProgramTest
     Protected ReadOnly Pictures As New Dictionary(Of String, String)
     Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private WithEvents Clock As New Timer With {.Interval = 50}
-    Private ReadOnly Seen As New List(Of Form)
     Private Busy As Boolean
     Private Deadline As DateTime
 
@@ -34,10 +33,9 @@ Public MustInherit Class ProgramTest
         For Each window In Application.OpenForms.Cast(Of Form).Reverse().ToArray()
             If Not TypeOf window Is Main Then window.Close()
         Next
-        ' Dialogs are disposed here, newest first: one that Mono finalizes after its owner fails.
-        For Each window In Seen.AsEnumerable().Reverse()
-            window.Dispose()
-        Next
+        ' Forms left undisposed are finalized here, as they would be in the running program.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Global.quiz4.My.MyProject.Forms.Main = Nothing
     End Sub
 
@@ -52,6 +50,19 @@ Public MustInherit Class ProgramTest
         End If
         Return window
     End Function
+
+    ' Plays the quiz of title 1 from the main window; pick "R" answers all right, "W" all wrong.
+    Protected Sub Play(registered As Boolean, pick As String, ParamArray afterwards() As Action)
+        Dim window = ShowMain(registered)
+        window.Combo_Question_Title.SelectedIndex = 1
+        Reply("Yes")
+        AnswerAll(pick)
+        Reply("OK")
+        For Each action In afterwards
+            action()
+        Next
+        Run(Sub() window.Button_Start.PerformClick())
+    End Sub
 
     Protected Sub Execute(sql As String, ParamArray values() As Object)
         connect_db()
@@ -184,7 +195,6 @@ Public MustInherit Class ProgramTest
         Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso f.DialogResult = DialogResult.None)
         If top Is Nothing OrElse Not Steps.Peek().Key(top) Then Return
         Dim act = Steps.Dequeue().Value
-        Seen.Add(top)
         Deadline = DateTime.Now.AddSeconds(30)
         Busy = True
         top.BeginInvoke(Sub()

@@ -24,13 +24,8 @@ Public Class JobTests
     <Fact>
     Public Sub Job02_PlayAsksTenOfTheQuestions()
         AddQuiz(1, 12)
-        Dim window = ShowMain()
-        window.Combo_Question_Title.SelectedIndex = 1
 
-        Reply("Yes")
-        AnswerAll("R")
-        Reply("OK")
-        Run(Sub() window.Button_Start.PerformClick())
+        Play(False, "R")
 
         Assert.Equal(10, Pictures.Count)
         Assert.Contains("正解数は、１０問です。", Messages(1))
@@ -42,18 +37,8 @@ Public Class JobTests
     Public Sub Job03_RankingEntryTakesTheNameInPlace()
         AddQuiz(1, 10)
         SeedRanking(1, 3000, 2000, 90, 80, 70, 60, 50, 40, 30, 20)
-        Dim window = ShowMain(registered:=True)
-        window.Combo_Question_Title.SelectedIndex = 1
 
-        Reply("Yes")
-        AnswerAll("R")
-        Reply("OK")
-        Reply("Yes")
-        Type("ＡＢＣＤＥＦＧＨＩＪＫ")
-        Reply("OK")
-        Type("Taro")
-        Reply("OK")
-        Run(Sub() window.Button_Start.PerformClick())
+        Play(True, "R", Sub() Reply("Yes"), Sub() Type("ＡＢＣＤＥＦＧＨＩＪＫ"), Sub() Reply("OK"), Sub() Type("Taro"), Sub() Reply("OK"))
 
         Assert.Equal("3 位にランクインしました。" & vbCrLf & "名前を登録しますか？", Messages(2))
         Assert.Equal("20バイト以下(全角10文字)で入力して下さい。", Messages(3))
@@ -173,7 +158,7 @@ Public Class JobTests
         Using image As New Bitmap(4, 4)
             image.Save(picture, Imaging.ImageFormat.Png)
         End Using
-        Dim window = ShowMain()
+        ShowMain()
         Dim editor As New edit
         editor.Show()
         editor.Combo_Question_Title.SelectedIndex = 1
@@ -204,11 +189,7 @@ Public Class JobTests
         editor.Close()
         Execute("update Question set IMAGE_PATH='gone.png' where QUESTION_NO=1")
 
-        window.Combo_Question_Title.SelectedIndex = 1
-        Reply("Yes")
-        AnswerAll("R")
-        Reply("OK")
-        Run(Sub() window.Button_Start.PerformClick())
+        Play(False, "R")
 
         Assert.Equal(copy, Pictures("Q10"))
         Assert.Equal("", Pictures("Q1"))

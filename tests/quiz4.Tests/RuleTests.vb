@@ -2,19 +2,6 @@
 Public Class RuleTests
     Inherits ProgramTest
 
-    ' Plays the quiz of title 1 from the main window; pick "R" answers all right, "W" all wrong.
-    Private Sub Play(registered As Boolean, pick As String, ParamArray afterwards() As Action)
-        Dim window = ShowMain(registered)
-        window.Combo_Question_Title.SelectedIndex = 1
-        Reply("Yes")
-        AnswerAll(pick)
-        Reply("OK")
-        For Each action In afterwards
-            action()
-        Next
-        Run(Sub() window.Button_Start.PerformClick())
-    End Sub
-
     <Theory>
     <InlineData(1, 500)>
     <InlineData(10, 5000)>
