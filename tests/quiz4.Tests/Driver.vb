@@ -19,6 +19,7 @@ Public MustInherit Class ProgramTest
     Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private WithEvents Clock As New Timer With {.Interval = 50}
     Private Busy As Boolean
+    Private Failure As String
     Private Deadline As DateTime
 
     Protected Sub New()
@@ -181,16 +182,25 @@ Public MustInherit Class ProgramTest
         Deadline = DateTime.Now.AddSeconds(30)
         Clock.Start()
         start()
-        While Steps.Count > 0 OrElse Busy
+        While (Steps.Count > 0 OrElse Busy) AndAlso Failure Is Nothing
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End While
         Clock.Stop()
+        If Failure IsNot Nothing Then Throw New Xunit.Sdk.XunitException(Failure)
     End Sub
 
-    ' A step is done outside the tick, since Mono fires no tick while a tick is running.
+    ' A step is done outside the tick, since Mono fires no tick while a tick runs, nor ever again
+    ' after one has thrown. After a failure every window over the main one is closed, newest first.
     Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
-        If DateTime.Now > Deadline Then Throw New TimeoutException(Steps.Count & " steps left; messages: " & String.Join(" / ", Messages))
+        If Failure Is Nothing AndAlso DateTime.Now > Deadline Then Failure = Steps.Count & " steps left; messages: " & String.Join(" / ", Messages)
+        If Failure IsNot Nothing Then
+            Dim window = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso Not TypeOf f Is Main)
+            If window Is Nothing Then Return
+            Dim buttons = window.Controls.OfType(Of Button)()
+            If buttons.Any() Then buttons.Last().PerformClick() Else window.Close()
+            Return
+        End If
         If Steps.Count = 0 OrElse Busy Then Return
         Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso f.DialogResult = DialogResult.None)
         If top Is Nothing OrElse Not Steps.Peek().Key(top) Then Return
@@ -199,7 +209,11 @@ Public MustInherit Class ProgramTest
         Busy = True
         top.BeginInvoke(Sub()
                             Busy = False
-                            act(top)
+                            Try
+                                act(top)
+                            Catch ex As Exception
+                                Failure = ex.ToString()
+                            End Try
                         End Sub)
     End Sub
 End Class
