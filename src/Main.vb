@@ -123,7 +123,8 @@ Public Class Main
         Dim Dlg As New licence
 
         Dlg.ShowDialog()
-        ' Disposed at once: under Mono a dialog's finalizer fails once its own controls are gone.
+        ' Disposed at once: under Mono, finalizing an undisposed dialog together with the message
+        ' boxes it owned can end the program.
         Dlg.Dispose()
 
     End Sub
