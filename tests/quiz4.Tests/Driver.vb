@@ -52,6 +52,22 @@ Public MustInherit Class ProgramTest
         Return window
     End Function
 
+    ''' <summary>The editor over the main window, with the given title chosen (0: none).</summary>
+    Protected Function ShowEditor(Optional title As Integer = 0) As edit
+        Dim editor As New edit
+        editor.Show()
+        If title > 0 Then editor.Combo_Question_Title.SelectedIndex = title
+        Return editor
+    End Function
+
+    ''' <summary>新規追加 in the editor: the title is typed and confirmed.</summary>
+    Protected Sub AddTitle(editor As edit, title As String)
+        Type(title)
+        Reply("Yes")
+        Reply("OK")
+        Run(Sub() editor.Button_Add_Title.PerformClick())
+    End Sub
+
     ' Plays the quiz of title 1 from the main window; pick "R" answers all right, "W" all wrong.
     Protected Sub Play(registered As Boolean, pick As String, ParamArray afterwards() As Action)
         Dim window = ShowMain(registered)

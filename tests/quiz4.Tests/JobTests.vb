@@ -87,13 +87,9 @@ Public Class JobTests
     Public Sub Job06_EditorAddsAndDeletesTitles()
         AddQuiz(1, 2)
         Dim window = ShowMain(registered:=True)
-        Dim editor As New edit
-        editor.Show()
+        Dim editor = ShowEditor()
 
-        Type("Geography")
-        Reply("Yes")
-        Reply("OK")
-        Run(Sub() editor.Button_Add_Title.PerformClick())
+        AddTitle(editor, "Geography")
 
         Assert.Equal({"1|Quiz1", "2|Geography"}, Rows("select * from Question_List order by 1", "QUESTION_TITLE_NO", "QUESTION_TITLE"))
         Assert.Equal({"1|Player_1|5|150", "10|Player_10|1|60"}, {Ranking(2)(0), Ranking(2)(9)})
@@ -114,9 +110,7 @@ Public Class JobTests
     Public Sub Job07_EditorSavesUpdatesAndDeletesQuestions()
         AddQuiz(1, 2)
         ShowMain(registered:=True)
-        Dim editor As New edit
-        editor.Show()
-        editor.Combo_Question_Title.SelectedIndex = 1
+        Dim editor = ShowEditor(title:=1)
         Assert.Equal(2, editor.Lst_Question_List.Items.Count)
         Assert.Equal("3", editor.Text_Question_No.Text)
 
@@ -159,9 +153,7 @@ Public Class JobTests
             image.Save(picture, Imaging.ImageFormat.Png)
         End Using
         ShowMain()
-        Dim editor As New edit
-        editor.Show()
-        editor.Combo_Question_Title.SelectedIndex = 1
+        Dim editor = ShowEditor(title:=1)
 
         ChooseFile(picture)
         Run(Sub() editor.Button_LoadImage.PerformClick())
@@ -198,8 +190,7 @@ Public Class JobTests
     <Fact>
     Public Sub Job09_EditorStoresThePassword()
         ShowMain(registered:=True)
-        Dim editor As New edit
-        editor.Show()
+        Dim editor = ShowEditor()
 
         editor.Txt_Passwd.Text = "secret"
         Reply("OK")

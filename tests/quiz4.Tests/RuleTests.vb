@@ -68,9 +68,7 @@ Public Class RuleTests
     Public Sub EditorRefusesEmptyOrTooLongFields(field As String, lines As Integer, width As Integer, message As String)
         AddQuiz(1, 0)
         ShowMain(registered:=True)
-        Dim editor As New edit
-        editor.Show()
-        editor.Combo_Question_Title.SelectedIndex = 1
+        Dim editor = ShowEditor(title:=1)
         For Each box In {editor.Text_Question, editor.Text_Answer1, editor.Text_Answer2, editor.Text_Answer3, editor.Text_Answer4}
             box.Text = "あ"
         Next
@@ -86,13 +84,9 @@ Public Class RuleTests
     <Fact>
     Public Sub TheFirstTitleIsNumberOne()
         ShowMain(registered:=True)
-        Dim editor As New edit
-        editor.Show()
+        Dim editor = ShowEditor()
 
-        Type("Geography")
-        Reply("Yes")
-        Reply("OK")
-        Run(Sub() editor.Button_Add_Title.PerformClick())
+        AddTitle(editor, "Geography")
 
         Assert.Equal({"1|Geography"}, Rows("select * from Question_List", "QUESTION_TITLE_NO", "QUESTION_TITLE"))
     End Sub
