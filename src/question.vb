@@ -187,7 +187,7 @@ Public Class question
             If Image_Path_Name <> "" Then
                 PictureBox1.ImageLocation = Image_Path_Name
             Else
-                PictureBox1.ImageLocation = ""
+                PictureBox1.Image = Nothing
             End If
 
             ' The question is typed out one character every 80 ms. Answer_Start is still False
@@ -244,7 +244,7 @@ Public Class question
         Label_Answer2.Text = ""
         Label_Answer3.Text = ""
         Label_Answer4.Text = ""
-        PictureBox1.ImageLocation = ""
+        PictureBox1.Image = Nothing
         Application.DoEvents()
     End Sub
 

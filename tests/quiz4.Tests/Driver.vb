@@ -15,7 +15,10 @@ Public MustInherit Class ProgramTest
     Protected ReadOnly Folder As String = Path.GetDirectoryName(GetType(Main).Assembly.Location)
     Protected ReadOnly Messages As New List(Of String)
     ' Question text, and the picture shown with it, as each question came up in a quiz.
-    Protected ReadOnly Pictures As New Dictionary(Of String, String)
+    ''' <summary>Each question asked, in order, and whether a picture was shown with it.</summary>
+    Protected ReadOnly Pictures As New Dictionary(Of String, Boolean)
+    ''' <summary>Run once each question is recorded, before it is answered.</summary>
+    Protected EachQuestion As Action
     Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private WithEvents Clock As New Timer With {.Interval = 50}
     Private Busy As Boolean
@@ -164,7 +167,8 @@ Public MustInherit Class ProgramTest
                    Sub(f)
                        Dim quiz = DirectCast(f, question)
                        answered = Shown(quiz)
-                       Pictures(quiz.Label_Question.Text) = quiz.PictureBox1.ImageLocation
+                       Pictures(quiz.Label_Question.Text) = quiz.PictureBox1.Image IsNot Nothing
+                       EachQuestion?.Invoke()
                        Click(quiz.Controls.OfType(Of Label).First(Function(l) l.Name.StartsWith("Label_Answer") AndAlso l.Text.StartsWith(pick)))
                    End Sub)
         Next

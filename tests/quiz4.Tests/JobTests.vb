@@ -179,12 +179,13 @@ Public Class JobTests
         Assert.Equal("", editor.Txt_Image_Path.Text)
         Assert.Null(editor.Picture_Image.Image)
         editor.Close()
-        Execute("update Question set IMAGE_PATH='gone.png' where QUESTION_NO=1")
+        ' Every question has the picture until two have shown it; then its file is gone.
+        Execute("update Question set IMAGE_PATH=?", "quiz4 test.png")
+        EachQuestion = Sub() If Pictures.Count = 2 Then File.Delete(copy)
 
         Play(False, "R")
 
-        Assert.Equal(copy, Pictures("Q10"))
-        Assert.Equal("", Pictures("Q1"))
+        Assert.Equal({True, True, False, False, False, False, False, False, False, False}, Pictures.Values)
     End Sub
 
     <Fact>
