@@ -80,6 +80,8 @@ Public Class Main
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK)
+            If Not IsNothing(DRead) Then DRead.Close()
+            If Not IsNothing(cn) Then disconnect_db()
 
         End Try
         New_Dlg.Dispose()

@@ -29,7 +29,7 @@ Module Module1
                    (ByVal lpApplicationName As String, _
                     ByVal lpKeyName As String, _
                     ByVal lpString As String, _
-                    ByVal lpFileName As String) As Long
+                    ByVal lpFileName As String) As Integer
 
     Private player As System.Media.SoundPlayer = Nothing
 

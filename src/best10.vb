@@ -75,6 +75,10 @@ Public Class best10
 
             MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK)
 
+            'DB内が切断されていない場合切断
+            If Not IsNothing(DRead) Then DRead.Close()
+            If Not IsNothing(cn) Then disconnect_db()
+
             Exit Sub
 
         End Try

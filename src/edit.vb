@@ -53,6 +53,8 @@ Public Class edit
             '
         Catch ex As Exception
             MessageBox.Show(ex.Message, "エラー", MessageBoxButtons.OK)
+            If Not IsNothing(DRead) Then DRead.Close()
+            If Not IsNothing(cn) Then disconnect_db()
             Exit Sub
         End Try
     End Sub
@@ -285,16 +287,20 @@ Public Class edit
                 System.IO.Directory.CreateDirectory(Image_Path)
             End If
             '
-            ' 同じ名前のイメージファイルがあればデーターを消去
-            If System.IO.File.Exists(System.IO.Path.Combine(Image_Path, i_FileName)) Then
-                ' File.Copy without overwrite fails when the target exists, so a file of the same
-                ' name is deleted first. Any other question that stores the same name then shows
-                ' the new picture.
-                System.IO.File.Delete(System.IO.Path.Combine(Image_Path, i_FileName))
+            ' A picture chosen in the image folder itself is already there: it is neither deleted
+            ' nor copied onto itself.
+            If StrComp(System.IO.Path.GetFullPath(OpenFileDialog1.FileName), System.IO.Path.GetFullPath(System.IO.Path.Combine(Image_Path, i_FileName)), CompareMethod.Text) <> 0 Then
+                ' 同じ名前のイメージファイルがあればデーターを消去
+                If System.IO.File.Exists(System.IO.Path.Combine(Image_Path, i_FileName)) Then
+                    ' File.Copy without overwrite fails when the target exists, so a file of the
+                    ' same name is deleted first. Any other question that stores the same name
+                    ' then shows the new picture.
+                    System.IO.File.Delete(System.IO.Path.Combine(Image_Path, i_FileName))
+                End If
+                '
+                ' 指定されたイメージファイルをimageディレクトリーにコピー
+                System.IO.File.Copy(OpenFileDialog1.FileName, System.IO.Path.Combine(Image_Path, i_FileName))
             End If
-            '
-            ' 指定されたイメージファイルをimageディレクトリーにコピー
-            System.IO.File.Copy(OpenFileDialog1.FileName, System.IO.Path.Combine(Image_Path, i_FileName))
             '
             ' イメージを表示
             Picture_Image.ImageLocation = System.IO.Path.Combine(Image_Path, i_FileName)
@@ -347,6 +353,7 @@ Public Class edit
                 ' Existence is checked first because max over no rows returns NULL, which cannot
                 ' be stored in an Integer.
                 If DRead.HasRows = True Then
+                    DRead.Close()
                     '
                     i_query = "select max(QUESTION_NO) as QNO from Question " & vbCrLf
                     i_query = i_query & "where QUESTION_TITLE_NO=" & Question_Title_No
@@ -622,6 +629,7 @@ Public Class edit
         DRead = com.ExecuteReader()
         '
         If DRead.HasRows = True Then
+            DRead.Close()
             i_query = "select max(QUESTION_TITLE_NO) as QNO from Question_List "
             com = New System.Data.OleDb.OleDbCommand(i_query, cn)
             DRead = com.ExecuteReader()

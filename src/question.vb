@@ -73,6 +73,7 @@ Public Class question
             ' Index 0 is unused, and indices 1 to Question_Total hold question numbers. Only the
             ' first 10 after shuffling are asked.
             ReDim Answer_No(Question_Total)
+            DRead.Close()
 
             '問題数に応じた配列を作成
             strSQL = "select QUESTION_NO from Question where QUESTION_TITLE_NO=" & Question_Title_No & " order by QUESTION_NO"

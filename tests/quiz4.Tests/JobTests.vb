@@ -162,6 +162,13 @@ Public Class JobTests
         Assert.Equal("quiz4 test.png", editor.Txt_Image_Path.Text)
         Assert.Equal(copy, editor.Picture_Image.ImageLocation)
         WaitFor(Function() editor.Picture_Image.Image IsNot Nothing)
+        ' Choosing the copy in the image folder keeps it (in a new editor, as the driver cannot
+        ' answer a second showing of one editor's file dialog).
+        editor.Close()
+        editor = ShowEditor(title:=1)
+        ChooseFile(copy)
+        Run(Sub() editor.Button_LoadImage.PerformClick())
+        Assert.True(File.Exists(copy))
 
         editor.Text_Question.Text = "Q10"
         editor.Text_Answer1.Text = "R10"
