@@ -289,7 +289,7 @@ Public Class edit
             '
             ' A picture chosen in the image folder itself is already there: it is neither deleted
             ' nor copied onto itself.
-            If StrComp(System.IO.Path.GetFullPath(OpenFileDialog1.FileName), System.IO.Path.GetFullPath(System.IO.Path.Combine(Image_Path, i_FileName)), CompareMethod.Text) <> 0 Then
+            If StrComp(OpenFileDialog1.FileName, System.IO.Path.Combine(Image_Path, i_FileName), CompareMethod.Text) <> 0 Then
                 ' 同じ名前のイメージファイルがあればデーターを消去
                 If System.IO.File.Exists(System.IO.Path.Combine(Image_Path, i_FileName)) Then
                     ' File.Copy without overwrite fails when the target exists, so a file of the
