@@ -59,13 +59,13 @@ Module Module1
     '=========================================================
     Public Function connect_db() As Boolean
         Dim ret As Boolean
-        Dim Purpose As String = "<ENCODED_DB_PASSWORD>"
+        Dim Encrypted_Passwd As String = "<ENCODED_DB_PASSWORD>"
 
         Try
             ' Jet 4.0 is a 32-bit provider, so the process must run as 32-bit.
             cn = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
                                            "Data Source=" & Data_Path & _
-                                           "; Jet OLEDB:Database Password=" & Decryption(Purpose) & ";")
+                                           "; Jet OLEDB:Database Password=" & Decryption(Encrypted_Passwd) & ";")
             cn.Open()
             ret = True
         Catch ex As Exception
